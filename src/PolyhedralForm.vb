@@ -73,12 +73,10 @@ Public Class PolyhedralForm
             NumToRoll.Text = CStr(1)
         End If
 
-        ' Zero and negative counts pass the test below. Every loop then runs no times, leaving an
-        ' empty list and a total of 0.
         RollNum = CInt(NumToRoll.Text)
 
         ' The die radios share one container, so at most one of the blocks below runs per click.
-        If RollNum <= 512 Then
+        If RollNum >= 1 AndAlso RollNum <= 512 Then
 
 
             ' Update Mod # Textbox from options if needed
@@ -738,7 +736,7 @@ Public Class PolyhedralForm
 
         Else
 
-' This is reached from the Else for counts above 512 and by jump from any run-time error.
+' This is reached from the Else for counts outside 1 to 512 and by jump from any run-time error.
 ' Execution then falls through to reset NumToRoll and leave.
 ValidateErr:
             MsgBox("You have either not specified enough dice or tried too many.  A correct entry is from 1 to 512.", MsgBoxStyle.Critical, "Invalid # To Roll")

@@ -39,8 +39,9 @@ Public Class PolyhedralFormTests
     End Sub
 
     <Fact>
-    Public Sub TheCountBoxRollsOneWhenBlankAndRefusesOver512()
+    Public Sub TheCountBoxRollsOneWhenBlankAndRefusesOutside1To512()
         Assert.Single(Roll(""))
+        Assert.Equal("Invalid # To Roll", RollRefused("0"))
         Assert.Equal("Invalid # To Roll", RollRefused("513"))
         Assert.Equal("1", Dice.NumToRoll.Text)
     End Sub
