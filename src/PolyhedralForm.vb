@@ -70,7 +70,7 @@ Public Class PolyhedralForm
         On Error GoTo ValidateErr
 
         If NumToRoll.Text = vbNullString Then
-            NumToRoll.Text = CStr(1)
+            NumToRoll.Text = "1"
         End If
 
         RollNum = CInt(NumToRoll.Text)
@@ -93,7 +93,7 @@ Public Class PolyhedralForm
             RollList.Items.Clear()
             ' Each die adds to the number already in this box, so without this reset a new click
             ' would add onto the previous total.
-            TotalRollBox.Text = CStr(0)
+            TotalRollBox.Text = "0"
 
             ' ********************************************
             ' **************** d4 Roll Code **************
@@ -160,7 +160,7 @@ Public Class PolyhedralForm
 
                     ' The running total lives only in the text of TotalRollBox and is read back
                     ' for every die. That is why the box is set to 0 before any loop runs.
-                    TotalRoll = CInt(CDbl(Roll) + CDbl(TotalRollBox.Text))
+                    TotalRoll = CInt(Roll + CDbl(TotalRollBox.Text))
 
                     If ShowOptions.EnableMods.Checked = True Then
                         FindModNumber()
@@ -232,7 +232,7 @@ Public Class PolyhedralForm
 
                     RollList.Items.Add(Roll)
 
-                    TotalRoll = CInt(CDbl(Roll) + CDbl(TotalRollBox.Text))
+                    TotalRoll = CInt(Roll + CDbl(TotalRollBox.Text))
 
                     If ShowOptions.EnableMods.Checked = True Then
                         FindModNumber()
@@ -299,7 +299,7 @@ Public Class PolyhedralForm
 
                     RollList.Items.Add(Roll)
 
-                    TotalRoll = CInt(CDbl(Roll) + CDbl(TotalRollBox.Text))
+                    TotalRoll = CInt(Roll + CDbl(TotalRollBox.Text))
 
                     If ShowOptions.EnableMods.Checked = True Then
                         FindModNumber()
@@ -366,7 +366,7 @@ Public Class PolyhedralForm
 
                     RollList.Items.Add(Roll)
 
-                    TotalRoll = CInt(CDbl(Roll) + CDbl(TotalRollBox.Text))
+                    TotalRoll = CInt(Roll + CDbl(TotalRollBox.Text))
 
                     If ShowOptions.EnableMods.Checked = True Then
                         FindModNumber()
@@ -434,7 +434,7 @@ Public Class PolyhedralForm
 
                     RollList.Items.Add(Roll)
 
-                    TotalRoll = CInt(CDbl(Roll) + CDbl(TotalRollBox.Text))
+                    TotalRoll = CInt(Roll + CDbl(TotalRollBox.Text))
 
                     If ShowOptions.EnableMods.Checked = True Then
                         FindModNumber()
@@ -504,7 +504,7 @@ Public Class PolyhedralForm
 
                     RollList.Items.Add(Roll)
 
-                    TotalRoll = CInt(CDbl(Roll) + CDbl(TotalRollBox.Text))
+                    TotalRoll = CInt(Roll + CDbl(TotalRollBox.Text))
 
                     If ShowOptions.EnableMods.Checked = True Then
                         FindModNumber()
@@ -582,7 +582,6 @@ Public Class PolyhedralForm
                             ' and 0 and 5 give "05", which reads as 5. Each of the three results
                             ' here is 0 to 99, and a 00 counts as 0 in the average, not as 100.
                             Roll1 = CInt(Roll3 & Roll4)
-                            Roll1 *= 1
                             ' First 2d10 roll for the average...
 
                             Randomize()
@@ -608,7 +607,6 @@ Public Class PolyhedralForm
                             End If
 
                             Roll2 = CInt(Roll3 & Roll4)
-                            Roll2 *= 1
                             ' Second 2d10 roll for the average...
 
                             Randomize()
@@ -634,7 +632,6 @@ Public Class PolyhedralForm
                             End If
 
                             Roll5 = CInt(Roll3 & Roll4)
-                            Roll5 *= 1
                             ' Third 2d10 roll for the average...
 
                             Roll0 = CInt(Math.Round((Roll1 + Roll2 + Roll5) / 3, 0))
@@ -708,8 +705,6 @@ Public Class PolyhedralForm
                     End If
                     Dim Roll As Integer = Roll0
 
-                    Roll *= 1
-
                     ' A 00 result reads as 100, so percentile rolls run 1 to 100. In the average
                     ' path this applies only to the averaged value: 00, 00 and 00 average to 0 and
                     ' show as 100.
@@ -741,12 +736,12 @@ Public Class PolyhedralForm
 ValidateErr:
             MsgBox("You have either not specified enough dice or tried too many.  A correct entry is from 1 to 512.", MsgBoxStyle.Critical, "Invalid # To Roll")
 
-            NumToRoll.Text = CStr(1)
+            NumToRoll.Text = "1"
 
         End If
 
         ' This runs after every path, so the count box returns to 1 after each click.
-        NumToRoll.Text = CStr(1)
+        NumToRoll.Text = "1"
         On Error GoTo -1
 
     End Sub
@@ -779,7 +774,6 @@ ValidateErr:
         If ShowOptions.EnableMods.Checked = True Then
             If ShowOptions.AddModRadio.Checked = True Then
                 ModNum = CInt(ShowOptions.ModValBox.Text)
-                ModNum *= 1
             End If
 
             If ShowOptions.MinsModRadio.Checked = True Then
@@ -798,37 +792,37 @@ ValidateErr:
     ''' </summary>
     Private Sub Rolld4Radio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rolld4Radio.CheckedChanged
         If Rolld4Radio.Checked = True Then
-            ShowOptions.WeightBox.Text = CStr(2)
+            ShowOptions.WeightBox.Text = "2"
         End If
     End Sub
 
     Private Sub Rolld6Radio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rolld6Radio.CheckedChanged
         If Rolld6Radio.Checked = True Then
-            ShowOptions.WeightBox.Text = CStr(3)
+            ShowOptions.WeightBox.Text = "3"
         End If
     End Sub
 
     Private Sub Rolld8Radio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rolld8Radio.CheckedChanged
         If Rolld8Radio.Checked = True Then
-            ShowOptions.WeightBox.Text = CStr(4)
+            ShowOptions.WeightBox.Text = "4"
         End If
     End Sub
 
     Private Sub Rolld10Radio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rolld10Radio.CheckedChanged
         If Rolld10Radio.Checked = True Then
-            ShowOptions.WeightBox.Text = CStr(5)
+            ShowOptions.WeightBox.Text = "5"
         End If
     End Sub
 
     Private Sub RollD12Radio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RollD12Radio.CheckedChanged
         If RollD12Radio.Checked = True Then
-            ShowOptions.WeightBox.Text = CStr(6)
+            ShowOptions.WeightBox.Text = "6"
         End If
     End Sub
 
     Private Sub Rolld20Radio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rolld20Radio.CheckedChanged
         If Rolld20Radio.Checked = True Then
-            ShowOptions.WeightBox.Text = CStr(8)
+            ShowOptions.WeightBox.Text = "8"
         End If
     End Sub
 
@@ -836,7 +830,7 @@ ValidateErr:
         If RollPDRadio.Checked = True Then
             ' Percentile uses 5 per digit. The raw digit is 5 to 14, and 10 to 14 all clamp to 10
             ' and then map to 0, so a 0 digit comes up half the time.
-            ShowOptions.WeightBox.Text = CStr(5)
+            ShowOptions.WeightBox.Text = "5"
         End If
     End Sub
 
