@@ -540,12 +540,12 @@ Public Class PolyhedralForm
 
                     ' These locals shadow the class fields Roll1, Roll2 and Roll3 inside this
                     ' loop, so the percentile code leaves the field values alone.
-                    Dim Roll0 As Integer
+                    Dim Roll As Integer
                     Dim Roll1 As Integer
                     Dim Roll2 As Integer
+                    Dim TensDigit As Integer
+                    Dim UnitsDigit As Integer
                     Dim Roll3 As Integer
-                    Dim Roll4 As Integer
-                    Dim Roll5 As Integer
 
                     ' Check for re-roll of low value rolls and re-roll accordingly...	
                     If ShowOptions.AllowEnhance.Checked = True Then
@@ -554,156 +554,155 @@ Public Class PolyhedralForm
                         ' ********************************************
                         If ShowOptions.AvgRadio.Checked = True Then
                             Randomize()
-                            Roll3 = CInt(Int((10 * Rnd()) + dielb))
+                            TensDigit = CInt(Int((10 * Rnd()) + dielb))
 
-                            If Roll3 > 10 Then
-                                Roll3 = 10
+                            If TensDigit > 10 Then
+                                TensDigit = 10
                             End If
 
                             Randomize()
-                            Roll4 = CInt(Int((10 * Rnd()) + dielb))
+                            UnitsDigit = CInt(Int((10 * Rnd()) + dielb))
 
-                            If Roll4 > 10 Then
-                                Roll4 = 10
+                            If UnitsDigit > 10 Then
+                                UnitsDigit = 10
                             End If
 
                             ' The clamp above has to come before this mapping, so each digit ends
                             ' up 0 to 9. A loaded digit of 12 would otherwise be joined as "12"
                             ' and give a three-digit roll.
-                            If Roll3 = 10 Then
-                                Roll3 = 0
+                            If TensDigit = 10 Then
+                                TensDigit = 0
                             End If
 
-                            If Roll4 = 10 Then
-                                Roll4 = 0
+                            If UnitsDigit = 10 Then
+                                UnitsDigit = 0
                             End If
 
                             ' The two digits are joined as text, tens first, so 3 and 7 give 37,
                             ' and 0 and 5 give "05", which reads as 5. Each of the three results
                             ' here is 0 to 99, and a 00 counts as 0 in the average, not as 100.
-                            Roll1 = CInt(Roll3 & Roll4)
+                            Roll1 = CInt(TensDigit & UnitsDigit)
                             ' First 2d10 roll for the average...
 
                             Randomize()
-                            Roll3 = CInt(Int((10 * Rnd()) + dielb))
+                            TensDigit = CInt(Int((10 * Rnd()) + dielb))
 
-                            If Roll3 > 10 Then
-                                Roll3 = 10
+                            If TensDigit > 10 Then
+                                TensDigit = 10
                             End If
 
                             Randomize()
-                            Roll4 = CInt(Int((10 * Rnd()) + dielb))
+                            UnitsDigit = CInt(Int((10 * Rnd()) + dielb))
 
-                            If Roll4 > 10 Then
-                                Roll4 = 10
+                            If UnitsDigit > 10 Then
+                                UnitsDigit = 10
                             End If
 
-                            If Roll3 = 10 Then
-                                Roll3 = 0
+                            If TensDigit = 10 Then
+                                TensDigit = 0
                             End If
 
-                            If Roll4 = 10 Then
-                                Roll4 = 0
+                            If UnitsDigit = 10 Then
+                                UnitsDigit = 0
                             End If
 
-                            Roll2 = CInt(Roll3 & Roll4)
+                            Roll2 = CInt(TensDigit & UnitsDigit)
                             ' Second 2d10 roll for the average...
 
                             Randomize()
-                            Roll3 = CInt(Int((10 * Rnd()) + dielb))
+                            TensDigit = CInt(Int((10 * Rnd()) + dielb))
 
-                            If Roll3 > 10 Then
-                                Roll3 = 10
+                            If TensDigit > 10 Then
+                                TensDigit = 10
                             End If
 
                             Randomize()
-                            Roll4 = CInt(Int((10 * Rnd()) + dielb))
+                            UnitsDigit = CInt(Int((10 * Rnd()) + dielb))
 
-                            If Roll4 > 10 Then
-                                Roll4 = 10
+                            If UnitsDigit > 10 Then
+                                UnitsDigit = 10
                             End If
 
-                            If Roll3 = 10 Then
-                                Roll3 = 0
+                            If TensDigit = 10 Then
+                                TensDigit = 0
                             End If
 
-                            If Roll4 = 10 Then
-                                Roll4 = 0
+                            If UnitsDigit = 10 Then
+                                UnitsDigit = 0
                             End If
 
-                            Roll5 = CInt(Roll3 & Roll4)
+                            Roll3 = CInt(TensDigit & UnitsDigit)
                             ' Third 2d10 roll for the average...
 
-                            Roll0 = CInt(Math.Round((Roll1 + Roll2 + Roll5) / 3, 0))
+                            Roll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
 
                         Else
                             Randomize()
-                            Roll3 = CInt(Int((10 * Rnd()) + dielb))
+                            TensDigit = CInt(Int((10 * Rnd()) + dielb))
 
                             ' Only a digit of exactly 1 is re-rolled here. It happens before the
                             ' clamp and the 10-to-0 mapping, so a digit that later becomes 0 is
                             ' kept.
-                            If ShowOptions.ReRoll1Radio.Checked = True AndAlso Roll3 = 1 Then
-                                While Roll3 = 1
+                            If ShowOptions.ReRoll1Radio.Checked = True AndAlso TensDigit = 1 Then
+                                While TensDigit = 1
                                     Randomize()
-                                    Roll3 = CInt(Int((10 * Rnd()) + dielb))
+                                    TensDigit = CInt(Int((10 * Rnd()) + dielb))
                                 End While
                             End If
 
-                            If Roll3 > 10 Then
-                                Roll3 = 10
+                            If TensDigit > 10 Then
+                                TensDigit = 10
                             End If
 
                             Randomize()
-                            Roll4 = CInt(Int((10 * Rnd()) + dielb))
+                            UnitsDigit = CInt(Int((10 * Rnd()) + dielb))
 
-                            If ShowOptions.ReRoll1Radio.Checked = True AndAlso Roll4 = 1 Then
-                                While Roll4 = 1
+                            If ShowOptions.ReRoll1Radio.Checked = True AndAlso UnitsDigit = 1 Then
+                                While UnitsDigit = 1
                                     Randomize()
-                                    Roll4 = CInt(Int((10 * Rnd()) + dielb))
+                                    UnitsDigit = CInt(Int((10 * Rnd()) + dielb))
                                 End While
                             End If
 
-                            If Roll4 > 10 Then
-                                Roll4 = 10
+                            If UnitsDigit > 10 Then
+                                UnitsDigit = 10
                             End If
 
-                            If Roll3 = 10 Then
-                                Roll3 = 0
+                            If TensDigit = 10 Then
+                                TensDigit = 0
                             End If
 
-                            If Roll4 = 10 Then
-                                Roll4 = 0
+                            If UnitsDigit = 10 Then
+                                UnitsDigit = 0
                             End If
 
-                            Roll0 = CInt(Roll3 & Roll4)
+                            Roll = CInt(TensDigit & UnitsDigit)
                         End If
                     Else
                         Randomize()
-                        Roll3 = CInt(Int((10 * Rnd()) + dielb))
+                        TensDigit = CInt(Int((10 * Rnd()) + dielb))
 
-                        If Roll3 > 10 Then
-                            Roll3 = 10
+                        If TensDigit > 10 Then
+                            TensDigit = 10
                         End If
 
                         Randomize()
-                        Roll4 = CInt(Int((10 * Rnd()) + dielb))
+                        UnitsDigit = CInt(Int((10 * Rnd()) + dielb))
 
-                        If Roll4 > 10 Then
-                            Roll4 = 10
+                        If UnitsDigit > 10 Then
+                            UnitsDigit = 10
                         End If
 
-                        If Roll3 = 10 Then
-                            Roll3 = 0
+                        If TensDigit = 10 Then
+                            TensDigit = 0
                         End If
 
-                        If Roll4 = 10 Then
-                            Roll4 = 0
+                        If UnitsDigit = 10 Then
+                            UnitsDigit = 0
                         End If
 
-                        Roll0 = CInt(Roll3 & Roll4)
+                        Roll = CInt(TensDigit & UnitsDigit)
                     End If
-                    Dim Roll As Integer = Roll0
 
                     ' A 00 result reads as 100, so percentile rolls run 1 to 100. In the average
                     ' path this applies only to the averaged value: 00, 00 and 00 average to 0 and
