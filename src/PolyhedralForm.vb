@@ -33,13 +33,12 @@ Public Class PolyhedralForm
     Private dielb As Integer
     Private ModNum As Integer
     ''' <summary>
-    ''' Roll1 to Roll3 and AvgRoll are shared by the d4 to d20 average paths and are overwritten for
+    ''' Roll1 to Roll3 are shared by the d4 to d20 average paths and are overwritten for
     ''' every die.
     ''' </summary>
     Private Roll1 As Integer
     Private Roll2 As Integer
     Private Roll3 As Integer
-    Private AvgRoll As Integer
 
     Public Shared Sub Main()
         Application.Run(New PolyhedralForm())
@@ -127,9 +126,7 @@ Public Class PolyhedralForm
                             ' values above 4 go into the average unclamped. A whole sum divided by
                             ' 3 leaves .0, .33 or .67, so rounding never meets a half: 2, 3 and 5
                             ' give 3.33, shown as 3; 3, 4 and 4 give 3.67, shown as 4.
-                            AvgRoll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
-
-                            Roll = AvgRoll
+                            Roll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
                         Else
                             Randomize()
                             Roll = CInt(Int((4 * Rnd()) + dielb))
@@ -203,9 +200,7 @@ Public Class PolyhedralForm
                             Randomize()
                             Roll3 = CInt(Int((6 * Rnd()) + dielb))
 
-                            AvgRoll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
-
-                            Roll = AvgRoll
+                            Roll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
                         Else
                             Randomize()
                             Roll = CInt(Int((6 * Rnd()) + dielb))
@@ -272,9 +267,7 @@ Public Class PolyhedralForm
                             Randomize()
                             Roll3 = CInt(Int((8 * Rnd()) + dielb))
 
-                            AvgRoll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
-
-                            Roll = AvgRoll
+                            Roll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
                         Else
                             Randomize()
                             Roll = CInt(Int((8 * Rnd()) + dielb))
@@ -340,9 +333,7 @@ Public Class PolyhedralForm
                             Randomize()
                             Roll3 = CInt(Int((10 * Rnd()) + dielb))
 
-                            AvgRoll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
-
-                            Roll = AvgRoll
+                            Roll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
                         Else
                             Randomize()
                             Roll = CInt(Int((10 * Rnd()) + dielb))
@@ -408,9 +399,7 @@ Public Class PolyhedralForm
                             Randomize()
                             Roll3 = CInt(Int((12 * Rnd()) + dielb))
 
-                            AvgRoll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
-
-                            Roll = AvgRoll
+                            Roll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
                         Else
                             Randomize()
                             Roll = CInt(Int((12 * Rnd()) + dielb))
@@ -477,9 +466,7 @@ Public Class PolyhedralForm
                             Randomize()
                             Roll3 = CInt(Int((20 * Rnd()) + dielb))
 
-                            AvgRoll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
-
-                            Roll = AvgRoll
+                            Roll = CInt(Math.Round((Roll1 + Roll2 + Roll3) / 3, 0))
                         Else
                             Randomize()
                             Roll = CInt(Int((20 * Rnd()) + dielb))
